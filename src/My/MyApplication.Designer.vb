@@ -17,7 +17,7 @@ Namespace My
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = Global.RiskLab.Form1
+            Me.MainForm = Global.RiskLab.MainForm
         End Sub
     End Class
 End Namespace

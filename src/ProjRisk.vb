@@ -1,0 +1,3 @@
+Public Class ProjRisk
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Projects
+
+End Class

@@ -1,0 +1,3 @@
+Public Class RiskEditor
+
+End Class

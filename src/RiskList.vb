@@ -1,0 +1,3 @@
+Public Class RiskList
+
+End Class

@@ -1,0 +1,3 @@
+Public Class RiskMAP
+
+End Class

@@ -1,0 +1,3 @@
+Public Class RiskMenu
+
+End Class

@@ -1,0 +1,3 @@
+Public Class VaR
+
+End Class
