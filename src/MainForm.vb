@@ -150,6 +150,11 @@ Public Class MainForm
         ChildForm.FormBorderStyle = FormBorderStyle.None
         ChildForm.Dock = DockStyle.Fill
         PanelForm.Controls.Add(ChildForm)
+        ' Under Mono BringToFront doesn't raise a child form's window over the others; sending
+        ' the others to the back puts the newest in front there too.
+        For Each f In PanelForm.Controls.OfType(Of Form).ToArray()
+            If f IsNot ChildForm Then f.SendToBack()
+        Next
         PanelForm.Tag = ChildForm
         ChildForm.BringToFront()
         ChildForm.Show()

@@ -16,7 +16,53 @@ Public Module MainModule
     ' A colour per risk of the list.
     Public clr1(0) As Color
 
+    ''' <summary>
+    ''' Loads the Projects table into the Projects screen's grid; column 0 holds the hidden ID.
+    ''' </summary>
     Sub ProjLoad()
+        Dim myConn As New SqlClient.SqlConnection(WAY(3))
+        Dim myCmd = myConn.CreateCommand
+        myConn.Open()
+        myCmd.CommandText = "SELECT ID, Name, ORG FROM Projects"
+        Dim myReader = myCmd.ExecuteReader
+        Projects.DataGridView1.Rows.Clear()
+        While myReader.Read()
+            Projects.DataGridView1.Rows.Add(myReader.Item(0), myReader.Item(1), myReader.Item(2))
+        End While
+        myReader.Close()
+        myConn.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Loads the chosen project's risks into CRisk (rows from 1) and into RiskList in the same
+    ''' order, so grid row i is CRisk row i + 1. A risk without probability gets "-".
+    ''' </summary>
+    Sub RiskLoad()
+        Dim myConn As New SqlClient.SqlConnection(WAY(3))
+        Dim myCmd = myConn.CreateCommand
+        myConn.Open()
+        myCmd.CommandText = "SELECT ID, Code, Name, Source, Impact, Probability FROM Risks WHERE PID=@PID ORDER BY ID"
+        myCmd.Parameters.AddWithValue("@PID", MainForm.PID.Text)
+        Dim myReader = myCmd.ExecuteReader
+        RiskList.DataGridView3.Rows.Clear()
+        Dim n = 0
+        ReDim CRisk(11, 0)
+        While myReader.Read()
+            n = n + 1
+            ReDim Preserve CRisk(11, n)
+            CRisk(0, n) = myReader.Item(0)
+            CRisk(1, n) = myReader.Item(1)
+            CRisk(3, n) = myReader.Item(2)
+            CRisk(4, n) = myReader.Item(3)
+            CRisk(7, n) = myReader.Item(4)
+            CRisk(9, n) = If(IsDBNull(myReader.Item(5)), "-", myReader.Item(5))
+            RiskList.DataGridView3.Rows.Add(False, CRisk(1, n), CRisk(3, n), CRisk(4, n), CRisk(7, n), CRisk(9, n))
+        End While
+        myReader.Close()
+        myConn.Close()
+        ' One map row and one colour per risk at most.
+        ReDim mp(n, 10)
+        ReDim clr1(n)
     End Sub
 
     Sub Expertselect()
