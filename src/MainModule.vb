@@ -68,7 +68,34 @@ Public Module MainModule
     Sub Expertselect()
     End Sub
 
+    ''' <summary>
+    ''' Draws the risk map of mp(1 .. mp(0, 0)) on RiskMAP: impact mp(i, 3) across, probability
+    ''' mp(i, 2) from 0 to 100 up, the dividing lines at half the largest impact and at 50, and each
+    ''' risk as a mark in its colour mp(i, 8) with its number i.
+    ''' </summary>
     Sub MAPC()
+        Dim w = RiskMAP.PictureBox1.Width, h = RiskMAP.PictureBox1.Height, m = 30
+        Dim c1 = 0.0
+        For i = 1 To mp(0, 0)
+            If Val(mp(i, 3)) > c1 Then c1 = Val(mp(i, 3))
+        Next
+        If c1 = 0 Then c1 = 1
+        Dim bmp As New Bitmap(w, h)
+        Dim g = Graphics.FromImage(bmp)
+        g.Clear(Color.White)
+        g.DrawRectangle(Pens.Black, m, m, w - 2 * m, h - 2 * m)
+        g.DrawLine(Pens.Gray, m + (w - 2 * m) \ 2, m, m + (w - 2 * m) \ 2, h - m)
+        g.DrawLine(Pens.Gray, m, h \ 2, w - m, h \ 2)
+        g.DrawString("Влияние", RiskMAP.Font, Brushes.Black, w \ 2 - 25, h - m + 5)
+        g.DrawString("Вероятность, %", RiskMAP.Font, Brushes.Black, m, 5)
+        For i = 1 To mp(0, 0)
+            Dim x = m + CInt(Val(mp(i, 3)) / c1 * (w - 2 * m))
+            Dim y = h - m - CInt(Val(mp(i, 2)) / 100 * (h - 2 * m))
+            g.FillEllipse(New SolidBrush(mp(i, 8)), x - 8, y - 8, 16, 16)
+            g.DrawString(i.ToString, RiskMAP.Font, Brushes.Black, x + 9, y - 8)
+        Next
+        g.Dispose()
+        RiskMAP.PictureBox1.Image = bmp
     End Sub
 
     Sub Prog_end()

@@ -45,6 +45,7 @@ Module App
 
     ' Runs a statement with @p0, @p1 ... on the program's database and returns the first value.
     Function Sql(text As String, ParamArray values() As Object) As Object
+        Dim started = Main ' WAY(3) is set when the main form loads.
         Using conn As New SqlClient.SqlConnection(WAY(3))
             conn.Open()
             Dim cmd = conn.CreateCommand()

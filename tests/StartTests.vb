@@ -6,7 +6,7 @@ Public Class StartTests
         Assert.Equal("http://127.0.0.1:8731", ADR)
         Assert.Equal("risklab", UN)
         Assert.Equal("risklab", UP)
-        Assert.IsType(Of ProjRisk)(f.PanelForm.Tag)
+        Assert.Single(f.PanelForm.Controls.OfType(Of ProjRisk)())
         Assert.Equal(Screen.PrimaryScreen.WorkingArea, f.Bounds)
         Assert.True(f.PRestore.Visible)
     End Sub
