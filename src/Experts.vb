@@ -39,10 +39,8 @@ Public Class Experts
             ' Status is kept as 0 or 1; any nonzero value shows as ticked.
             If myReader.Item(3) = 0 Then
                 DataGridView1.Item(3, g).Value = False
-                DataGridView1.Item(3, g).Value = CheckState.Unchecked
             Else
                 DataGridView1.Item(3, g).Value = True
-                DataGridView1.Item(3, g).Value = CheckState.Checked
             End If
             g = g + 1
         End While

@@ -347,6 +347,7 @@ Public Class MainForm
     End Sub
 
     Private Sub Button14_Click_1(sender As Object, e As EventArgs) Handles Button14.Click
+        If PID.Text = "0" Then Exit Sub
         RStatus.Visible = False
         Expertselect()
         FormToPanel(Experts)

@@ -65,7 +65,23 @@ Public Module MainModule
         ReDim clr1(n)
     End Sub
 
+    ''' <summary>
+    ''' Loads the experts of the current organisation CP(10, 1) into the Experts screen, as its own
+    ''' reload does: 0 the hidden ID, 1 name, 2 position, 3 the active tick from Status.
+    ''' </summary>
     Sub Expertselect()
+        Dim myConn As New SqlClient.SqlConnection(WAY(3))
+        Dim myCmd = myConn.CreateCommand
+        myConn.Open()
+        myCmd.CommandText = "SELECT * FROM Experts WHERE ORG=@ORG"
+        myCmd.Parameters.AddWithValue("@ORG", CP(10, 1).ToString)
+        Dim myReader = myCmd.ExecuteReader
+        Experts.DataGridView1.Rows.Clear()
+        While myReader.Read()
+            Experts.DataGridView1.Rows.Add(myReader.Item(0), myReader.Item(1), myReader.Item(2), myReader.Item(3) <> 0)
+        End While
+        myReader.Close()
+        myConn.Close()
     End Sub
 
     ''' <summary>
