@@ -35,7 +35,8 @@ Public Module MainModule
 
     ''' <summary>
     ''' Loads the chosen project's risks into CRisk (rows from 1) and into RiskList in the same
-    ''' order, so grid row i is CRisk row i + 1. A risk without probability gets "-".
+    ''' order, so grid row i is CRisk row i + 1. A risk without probability gets "-". RiskEditor
+    ''' gets them as they stand in the database, with the hidden ID that its Сохранить writes back to.
     ''' </summary>
     Sub RiskLoad()
         Dim myConn As New SqlClient.SqlConnection(WAY(3))
@@ -45,6 +46,7 @@ Public Module MainModule
         myCmd.Parameters.AddWithValue("@PID", MainForm.PID.Text)
         Dim myReader = myCmd.ExecuteReader
         RiskList.DataGridView3.Rows.Clear()
+        RiskEditor.DataGridView1.Rows.Clear()
         Dim n = 0
         ReDim CRisk(11, 0)
         While myReader.Read()
@@ -57,6 +59,7 @@ Public Module MainModule
             CRisk(7, n) = myReader.Item(4)
             CRisk(9, n) = If(IsDBNull(myReader.Item(5)), "-", myReader.Item(5))
             RiskList.DataGridView3.Rows.Add(False, CRisk(1, n), CRisk(3, n), CRisk(4, n), CRisk(7, n), CRisk(9, n))
+            RiskEditor.DataGridView1.Rows.Add(myReader.Item(0), myReader.Item(1), myReader.Item(2), myReader.Item(3), myReader.Item(4), myReader.Item(5))
         End While
         myReader.Close()
         myConn.Close()
