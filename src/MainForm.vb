@@ -231,11 +231,11 @@ Public Class MainForm
         FormToPanel(New VaR)
     End Sub
 
-    Private Sub Button17_Click(sender As Object, e As EventArgs)
+    Private Sub Button17_Click(sender As Object, e As EventArgs) Handles Button17.Click
         If PID.Text = "0" Then Exit Sub
         RStatus.Visible = False
         HideMenu()
-        FormToPanel(New VaR)
+        upd.Show()
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click

@@ -117,6 +117,10 @@ Public Module MainModule
         RiskMAP.PictureBox1.Image = bmp
     End Sub
 
+    ''' <summary>
+    ''' Ends the program, so that Updater.exe can put the update's files in its place.
+    ''' </summary>
     Sub Prog_end()
+        Application.Exit()
     End Sub
 End Module
