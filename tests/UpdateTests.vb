@@ -33,7 +33,10 @@ Public Class UpdateTests
     ' Picks the file in the open-file dialog as a user does: its name typed, then Enter.
     Sub CheckFile(rlu As String)
         Dim typing As New Threading.Thread(Sub()
-                                               Threading.Thread.Sleep(3000)
+                                               While Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.Text = "Открытие файла обновления")
+                                                   Threading.Thread.Sleep(200)
+                                               End While
+                                               Threading.Thread.Sleep(1000)
                                                Process.Start("xdotool", "type --delay 20 " & rlu).WaitForExit()
                                                Process.Start("xdotool", "key Return").WaitForExit()
                                            End Sub)
