@@ -11,8 +11,9 @@ Module Updater
                 IO.File.Delete(file)
             Else
                 ' A file in use stays readable by its process when it is deleted and replaced.
-                If IO.File.Exists(Path.Combine(target, name)) Then IO.File.Delete(Path.Combine(target, name))
-                IO.File.Move(file, Path.Combine(target, name))
+                Dim dest = Path.Combine(target, name)
+                If IO.File.Exists(dest) Then IO.File.Delete(dest)
+                IO.File.Move(file, dest)
             End If
         Next
     End Sub
