@@ -150,10 +150,10 @@ Public Class MainForm
         ChildForm.FormBorderStyle = FormBorderStyle.None
         ChildForm.Dock = DockStyle.Fill
         PanelForm.Controls.Add(ChildForm)
-        ' Under Mono BringToFront doesn't raise a child form's window over the others; sending
-        ' the others to the back puts the newest in front there too.
+        ' Under Mono BringToFront doesn't reliably raise a child form's window over the others;
+        ' hiding the others leaves the chosen one on screen, and Show below shows it again.
         For Each f In PanelForm.Controls.OfType(Of Form).ToArray()
-            If f IsNot ChildForm Then f.SendToBack()
+            If f IsNot ChildForm Then f.Hide()
         Next
         PanelForm.Tag = ChildForm
         ChildForm.BringToFront()

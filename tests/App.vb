@@ -1,4 +1,5 @@
 Imports System.Reflection
+Imports System.Runtime.InteropServices
 ''' <summary>
 ''' The program as the tests drive it: its main form shown once, as at start, clicks raised as a
 ''' user's would be, and SQL on the program's own database.
@@ -41,6 +42,29 @@ Module App
             If row.Cells(0).Value.ToString = id Then Raise(Forms.Projects.DataGridView1, "OnCellDoubleClick", New DataGridViewCellEventArgs(1, row.Index))
         Next
         Return id
+    End Function
+
+    Declare Function XOpenDisplay Lib "libX11" (name As IntPtr) As IntPtr
+    Declare Function XDefaultRootWindow Lib "libX11" (display As IntPtr) As IntPtr
+    Declare Function XTranslateCoordinates Lib "libX11" (display As IntPtr, src As IntPtr, dest As IntPtr, x As Integer, y As Integer, ByRef destX As Integer, ByRef destY As Integer, ByRef child As IntPtr) As Boolean
+    Declare Function XCloseDisplay Lib "libX11" (display As IntPtr) As Integer
+
+    ' The child form of PanelForm that the X server shows at the panel's centre: the deepest window
+    ' there, as the user sees it, walked up to the panel.
+    Function ShownForm() As Control
+        Application.DoEvents()
+        Dim display = XOpenDisplay(IntPtr.Zero), root = XDefaultRootWindow(display)
+        Dim centre = Main.PanelForm.PointToScreen(New Point(Main.PanelForm.Width \ 2, Main.PanelForm.Height \ 2))
+        Dim window = Main.PanelForm.Handle, child As IntPtr, x, y As Integer
+        Do While XTranslateCoordinates(display, root, window, centre.X, centre.Y, x, y, child) AndAlso child <> IntPtr.Zero
+            window = child
+        Loop
+        XCloseDisplay(display)
+        Dim shown = Control.FromChildHandle(window)
+        Do Until shown Is Nothing OrElse shown.Parent Is Main.PanelForm
+            shown = shown.Parent
+        Loop
+        Return shown
     End Function
 
     ' Runs a statement with @p0, @p1 ... on the program's database and returns the first value.

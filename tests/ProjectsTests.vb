@@ -42,4 +42,15 @@ Public Class ProjectsTests
         Assert.Same(shown, Main.PanelForm.Tag)
         Assert.Equal("Склад", Main.Label10.Text)
     End Sub
+
+    <Fact>
+    Sub ProjectsTwiceAndEditorThenBackShowTheChosenScreen()
+        Click(Main.Button1)
+        Click(Main.Button1)
+        Assert.Same(Forms.Projects, ShownForm())
+        Click(Main.Button13)
+        Assert.Same(Forms.RiskEditor, ShownForm())
+        Click(Forms.RiskEditor.Button2)
+        Assert.Same(Forms.Projects, ShownForm())
+    End Sub
 End Class
