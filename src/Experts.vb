@@ -47,11 +47,13 @@ Public Class Experts
         TextBox1.Text = ""
         TextBox2.Text = ""
         myReader.Close()
+        myConn.Close()
     End Sub
-    Dim x
+    Friend x
     Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellClick
         ' Button2 reads the ID from hidden column 0 of this row, so an edit always applies to the
-        ' last clicked row.
+        ' last clicked row. A header click on an empty grid has no row.
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         x = DataGridView1.CurrentRow.Index
         TextBox1.Text = DataGridView1.Item(1, x).Value
         TextBox2.Text = DataGridView1.Item(2, x).Value
@@ -60,6 +62,8 @@ Public Class Experts
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         If TextBox1.Text = "" Then Exit Sub
         If TextBox2.Text = "" Then Exit Sub
+        ' Without a clicked row there is no expert to change.
+        If x Is Nothing Then Exit Sub
         myConn = New SqlConnection(WAY(3))
         myCmd = myConn.CreateCommand
         myConn.Open()
@@ -91,6 +95,7 @@ Public Class Experts
         TextBox1.Text = ""
         TextBox2.Text = ""
         myReader.Close()
+        myConn.Close()
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click

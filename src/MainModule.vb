@@ -83,6 +83,8 @@ Public Module MainModule
         While myReader.Read()
             Experts.DataGridView1.Rows.Add(myReader.Item(0), myReader.Item(1), myReader.Item(2), myReader.Item(3) <> 0)
         End While
+        ' A row clicked before points into another list: Изменить waits for a new click.
+        Experts.x = Nothing
         myReader.Close()
         myConn.Close()
     End Sub

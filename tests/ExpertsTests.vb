@@ -62,6 +62,43 @@ Public Class ExpertsTests
     End Sub
 
     <Fact>
+    Sub ChangeWithoutAClickedRowChangesNobodyOnAnEmptyOrAFilledList()
+        ChooseNewProject("Эксперты 4", "ООО Эксперт-4")
+        Click(Main.Button14)
+        Screen.TextBox1.Text = "Волков В.В."
+        Screen.TextBox2.Text = "Юрист"
+        Click(Screen.Button2)
+        Add("Орлов О.О.", "Инженер")
+        Screen.TextBox1.Text = "Волков В.В."
+        Screen.TextBox2.Text = "Юрист"
+        Click(Screen.Button2)
+        Assert.Equal({"Орлов О.О."}, Names())
+        Assert.Equal(0L, Sql("SELECT COUNT(*) FROM Experts WHERE Name=@p0", "Волков В.В."))
+    End Sub
+
+    ' With a pool of one connection, a second Добавить or Изменить waits for the first one's.
+    <Fact>
+    Sub AddAndChangeGiveTheirConnectionBack()
+        ChooseNewProject("Эксперты 5", "ООО Эксперт-5")
+        Click(Main.Button14)
+        Dim connection = WAY(3)
+        WAY(3) = connection & "Max Pool Size=1;Connect Timeout=2;"
+        Try
+            Add("Орлов О.О.", "Инженер")
+            Add("Волков В.В.", "Инженер")
+            For Each name In {"Волков В.А.", "Волков В.Б."}
+                Screen.DataGridView1.CurrentCell = Screen.DataGridView1.Item(1, 1)
+                Raise(Screen.DataGridView1, "OnCellClick", New DataGridViewCellEventArgs(1, 1))
+                Screen.TextBox1.Text = name
+                Click(Screen.Button2)
+            Next
+        Finally
+            WAY(3) = connection
+        End Try
+        Assert.Equal({"Орлов О.О.", "Волков В.Б."}, Names())
+    End Sub
+
+    <Fact>
     Sub ExpertGroupNeedsAChosenProject()
         Main.PID.Text = "0"
         Click(Main.Button1)
