@@ -26,6 +26,12 @@ Public Class upd
             OpenFileDialog1.Title = "Открытие файла обновления"
 
             If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
+                ' The chosen file replaces an update found before: its files leave upd, and Обновить
+                ' waits for this check.
+                Button1.Enabled = False
+                For Each filetoDeleting As String In Directory.GetFiles(CurDir() + "\upd", "*.*", SearchOption.TopDirectoryOnly)
+                    File.Delete(filetoDeleting)
+                Next
                 ListBox1.Items.Add("Проверка файла обновления....")
                 My.Computer.FileSystem.CopyFile(OpenFileDialog1.FileName, CurDir() + "\upd\" + OpenFileDialog1.SafeFileName, True)
                 v_l = Mid(OpenFileDialog1.SafeFileName, 1, OpenFileDialog1.SafeFileName.Length - 4) + ".zip"
@@ -51,6 +57,11 @@ Public Class upd
             End If
         ElseIf ComboBox1.Text = "Интернет" Then
             Try
+                ' As with a file, the download replaces an update found before.
+                Button1.Enabled = False
+                For Each filetoDeleting As String In Directory.GetFiles(CurDir() + "\upd", "*.*", SearchOption.TopDirectoryOnly)
+                    File.Delete(filetoDeleting)
+                Next
                 Dim Client As WebClient = New WebClient()
                 Client.Proxy = New System.Net.WebProxy()
                 With Client
@@ -93,6 +104,9 @@ Public Class upd
                 ComboBox1.Items.Clear()
                 ComboBox1.Items.Add("Файл")
                 ComboBox1.Items.Add("Интернет")
+            Else
+                ' No answer counts as no connection, as a failed ping does below.
+                Throw New NetworkInformation.PingException("Not connected")
             End If
         Catch ex As Exception
             Label4.ForeColor = Color.Red
@@ -104,7 +118,7 @@ Public Class upd
 
     Private Sub ComboBox1_TextChanged(sender As Object, e As EventArgs) Handles ComboBox1.TextChanged
         If ComboBox1.Text = "Файл" Or ComboBox1.Text = "Интернет" Then
-            Button1.Enabled = True
+            Button3.Enabled = True
         End If
     End Sub
 
@@ -118,6 +132,8 @@ Public Class upd
         For Each filetoDeleting As String In filetoDelete
             File.Delete(filetoDeleting)
         Next
+        ' Nothing is left in upd to install.
+        Button1.Enabled = False
         Me.Hide()
     End Sub
 End Class

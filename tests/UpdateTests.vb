@@ -54,7 +54,10 @@ Public Class UpdateTests
 
     <Fact>
     Sub AFileForTheCurrentVersionIsReadyAndUpdateRunsTheUpdater()
-        CheckFile(MakeUpdate(True))
+        ' Checked twice: the second check replaces the update that the first one found.
+        Dim rlu = MakeUpdate(True)
+        CheckFile(rlu)
+        CheckFile(rlu)
         Assert.Equal({"Текущая версия ПО 1.0 ....", "Проверка файла обновления....", "Обнаружено обновление на версию 9.9 ......", "Обновление готово к установке...."}, Lines())
         Assert.True(Window.Button1.Enabled)
         Dim landed = Path.Combine(CurDir(), "risklab-update.txt")
@@ -85,11 +88,17 @@ Public Class UpdateTests
         Dim listener As New HttpListener()
         listener.Prefixes.Add(ADR & "/")
         listener.Start()
-        Dim serving = listener.GetContextAsync().ContinueWith(Sub(t)
-                                                                  If t.Result.Request.Url.AbsolutePath = "/upd/upd" & VER & ".rlu" Then t.Result.Response.OutputStream.Write(bytes, 0, bytes.Length) Else t.Result.Response.StatusCode = 404
-                                                                  t.Result.Response.Close()
-                                                              End Sub)
+        Dim serve = Sub()
+                        listener.GetContextAsync().ContinueWith(Sub(t)
+                                                                    If t.Result.Request.Url.AbsolutePath = "/upd/upd" & VER & ".rlu" Then t.Result.Response.OutputStream.Write(bytes, 0, bytes.Length) Else t.Result.Response.StatusCode = 404
+                                                                    t.Result.Response.Close()
+                                                                End Sub)
+                    End Sub
         Try
+            serve()
+            Check("Интернет")
+            ' Checked again while the update found first waits in upd.
+            serve()
             Check("Интернет")
         Finally
             listener.Close()
@@ -98,6 +107,10 @@ Public Class UpdateTests
         Click(Window.Button2)
         Assert.Empty(UpdFiles())
         Assert.False(Window.Visible)
+        ' Closed, nothing waits to be installed, and choosing a source checks nothing.
+        Click(Main.Button17)
+        Window.ComboBox1.Text = "Файл"
+        Assert.False(Window.Button1.Enabled)
         Check("Интернет")
         Assert.Equal("Нет доступа к источнику обновления.....", Lines().Last())
     End Sub
