@@ -282,8 +282,8 @@ Public Class MainForm
         RiskMAP.DataGridView1.Rows.Clear()
         sn = 0
         For i = 1 To mp(0, 0)
-            ' All comparisons are strict. A value exactly equal to c2, or exactly 50, matches no
-            ' branch, and mp(i, 9) keeps whatever it held before.
+            ' Only high is strict: a value exactly equal to c2, or exactly 50, counts on the lower
+            ' side.
             If mp(i, 3) > c2 And mp(i, 2) > 50 Then
                 ' High
                 RiskMAP.DataGridView1.Rows.Add()
@@ -295,13 +295,13 @@ Public Class MainForm
                 RiskMAP.DataGridView1.Item(3, sn).Value = mp(i, 1)
                 mp(i, 9) = "Высокий"
                 sn = sn + 1
-            ElseIf mp(i, 3) > c2 And mp(i, 2) < 50 Then
+            ElseIf mp(i, 3) > c2 And mp(i, 2) <= 50 Then
                 '   Mid
                 mp(i, 9) = "Средний"
-            ElseIf mp(i, 3) < c2 And mp(i, 2) > 50 Then
+            ElseIf mp(i, 3) <= c2 And mp(i, 2) > 50 Then
                 '   Mid
                 mp(i, 9) = "Средний"
-            ElseIf mp(i, 3) < c2 And mp(i, 2) < 50 Then
+            ElseIf mp(i, 3) <= c2 And mp(i, 2) <= 50 Then
                 ' Low
                 mp(i, 9) = "Низкий"
             End If

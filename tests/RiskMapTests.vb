@@ -35,10 +35,12 @@ Public Class RiskMapTests
 
     <Fact>
     Sub WithNoHighRiskTheListIsEmptyAndItsButtonDisabled()
-        ChooseNewProject("Карта без высоких", "ООО Карта", {"M1", "Срыв", "Поставщики", 8, 20}, {"L1", "Ошибка", "Персонал", 2, 10})
+        ChooseNewProject("Карта без высоких", "ООО Карта", {"M1", "Срыв", "Поставщики", 8, 50}, {"L1", "Ошибка", "Персонал", 4, 10})
         TickAllAndShowMap()
         Assert.Equal(0, Forms.RiskMAP.DataGridView1.RowCount)
         Assert.False(Forms.RiskMAP.Button1.Enabled)
+        ' A probability of 50 and an impact of half the largest lie on the lower side.
+        Assert.Equal({"Средний", "Низкий"}, {mp(1, 9), mp(2, 9)})
     End Sub
 
     <Fact>
