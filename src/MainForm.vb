@@ -2,9 +2,9 @@ Public Class MainForm
 
     Protected Overrides Sub WndProc(ByRef m As Message)
         ' 0x84 is WM_NCHITTEST. The low word of LParam holds the screen X and the high word holds
-        ' the screen Y.
+        ' the screen Y, both signed.
         If m.Msg = &H84 Then
-            Dim mp As Point = New Point(m.LParam.ToInt32() And &HFFFF, m.LParam.ToInt32() >> 16)
+            Dim mp As Point = New Point((m.LParam.ToInt32() << 16) >> 16, m.LParam.ToInt32() >> 16)
             mp = Me.PointToClient(mp)
             ' The form has no border, so this makes the bottom-right 10 px (cGrip) act as a resize
             ' corner. cGrip sits inside the 15 px (tolerance) square where the grip is painted.
@@ -23,13 +23,16 @@ Public Class MainForm
         Dim region As New Region(New Rectangle(0, 0, Me.ClientRectangle.Width, Me.ClientRectangle.Height))
         sizeGripRectangle = New Rectangle(Me.ClientRectangle.Width - tolerance, Me.ClientRectangle.Height - tolerance, tolerance, tolerance)
         region.Exclude(sizeGripRectangle)
+        Dim oldRegion = PanelContent.Region
         PanelContent.Region = region
+        oldRegion?.Dispose()
         ' Repaint so the grip follows the new corner.
         Me.Invalidate()
     End Sub
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         Dim blueBrush As SolidBrush = New SolidBrush(Color.FromArgb(244, 244, 244)) 'use whatever color you want here
         e.Graphics.FillRectangle(blueBrush, sizeGripRectangle)
+        blueBrush.Dispose()
         MyBase.OnPaint(e)
         ' The grip is drawn after the base paint so it sits on top of the filled square.
         ControlPaint.DrawSizeGrip(e.Graphics, Color.Transparent, sizeGripRectangle)
@@ -82,6 +85,8 @@ Public Class MainForm
     End Sub
 
     Private Sub PanelTitle_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelTitle.MouseMove
+        ' Only a drag with the left button moves the form.
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ' Release the mouse capture, then send WM_SYSCOMMAND (0x112) with the system move command
         ' so Windows drags the borderless form.
         ReleaseCapture()
@@ -134,6 +139,7 @@ Public Class MainForm
         UP = myReader(5)
         VER = myReader(2)
         myReader.Close()
+        myConn.Close()
         ' end of connection
 
         Label10.Text = ""
