@@ -112,10 +112,13 @@ Public Module MainModule
         For i = 1 To mp(0, 0)
             Dim x = m + CInt(Val(mp(i, 3)) / c1 * (w - 2 * m))
             Dim y = h - m - CInt(Val(mp(i, 2)) / 100 * (h - 2 * m))
-            g.FillEllipse(New SolidBrush(mp(i, 8)), x - 8, y - 8, 16, 16)
+            Using mark As New SolidBrush(mp(i, 8))
+                g.FillEllipse(mark, x - 8, y - 8, 16, 16)
+            End Using
             g.DrawString(i.ToString, RiskMAP.Font, Brushes.Black, x + 9, y - 8)
         Next
         g.Dispose()
+        RiskMAP.PictureBox1.Image?.Dispose()
         RiskMAP.PictureBox1.Image = bmp
     End Sub
 
