@@ -11,6 +11,11 @@ Public Class ExpertsTests
         Click(Screen.Button1)
     End Sub
 
+    Sub ClickRow(row As Integer)
+        Screen.DataGridView1.CurrentCell = Screen.DataGridView1.Item(1, row)
+        Raise(Screen.DataGridView1, "OnCellClick", New DataGridViewCellEventArgs(1, row))
+    End Sub
+
     Function Names() As Object()
         Return (From r As DataGridViewRow In Screen.DataGridView1.Rows Select r.Cells(1).Value).ToArray()
     End Function
@@ -51,8 +56,7 @@ Public Class ExpertsTests
         Sql("INSERT INTO Experts (Name, Position, Status, ORG) VALUES ('Орлов О.О.', 'Инженер', 1, 'ООО Эксперт-3')")
         Sql("INSERT INTO Experts (Name, Position, Status, ORG) VALUES ('Волков В.В.', 'Инженер', 0, 'ООО Эксперт-3')")
         Click(Main.Button14)
-        Screen.DataGridView1.CurrentCell = Screen.DataGridView1.Item(1, 1)
-        Raise(Screen.DataGridView1, "OnCellClick", New DataGridViewCellEventArgs(1, 1))
+        ClickRow(1)
         Assert.Equal("Волков В.В.", Screen.TextBox1.Text)
         Screen.TextBox1.Text = "Волков В.А."
         Screen.TextBox2.Text = "Главный инженер"
@@ -87,8 +91,7 @@ Public Class ExpertsTests
             Add("Орлов О.О.", "Инженер")
             Add("Волков В.В.", "Инженер")
             For Each name In {"Волков В.А.", "Волков В.Б."}
-                Screen.DataGridView1.CurrentCell = Screen.DataGridView1.Item(1, 1)
-                Raise(Screen.DataGridView1, "OnCellClick", New DataGridViewCellEventArgs(1, 1))
+                ClickRow(1)
                 Screen.TextBox1.Text = name
                 Click(Screen.Button2)
             Next
