@@ -4,11 +4,11 @@ Public Class MainForm
         ' 0x84 is WM_NCHITTEST. The low word of LParam holds the screen X and the high word holds
         ' the screen Y, both signed.
         If m.Msg = &H84 Then
-            Dim mp As Point = New Point((m.LParam.ToInt32() << 16) >> 16, m.LParam.ToInt32() >> 16)
-            mp = Me.PointToClient(mp)
+            Dim pos As Point = New Point((m.LParam.ToInt32() << 16) >> 16, m.LParam.ToInt32() >> 16)
+            pos = Me.PointToClient(pos)
             ' The form has no border, so this makes the bottom-right 10 px (cGrip) act as a resize
             ' corner. cGrip sits inside the 15 px (tolerance) square where the grip is painted.
-            If mp.X >= Me.ClientSize.Width - cGrip AndAlso mp.Y >= Me.ClientSize.Height - cGrip Then
+            If pos.X >= Me.ClientSize.Width - cGrip AndAlso pos.Y >= Me.ClientSize.Height - cGrip Then
                 m.Result = CType(17, IntPtr) ' HTBOTTOMRIGHT
                 Return
             End If
