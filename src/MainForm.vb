@@ -30,9 +30,9 @@ Public Class MainForm
         Me.Invalidate()
     End Sub
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
-        Dim blueBrush As SolidBrush = New SolidBrush(Color.FromArgb(244, 244, 244)) 'use whatever color you want here
-        e.Graphics.FillRectangle(blueBrush, sizeGripRectangle)
-        blueBrush.Dispose()
+        Dim gripBrush As SolidBrush = New SolidBrush(Color.FromArgb(244, 244, 244)) 'use whatever color you want here
+        e.Graphics.FillRectangle(gripBrush, sizeGripRectangle)
+        gripBrush.Dispose()
         MyBase.OnPaint(e)
         ' The grip is drawn after the base paint so it sits on top of the filled square.
         ControlPaint.DrawSizeGrip(e.Graphics, Color.Transparent, sizeGripRectangle)
