@@ -14,9 +14,9 @@ Public Class upd
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         ListBox1.Items.Clear()
         ListBox1.Items.Add("Текущая версия ПО " + MainModule.VER.ToString + " ....")
-        Dim v_l
-        Dim v_V As String
-        Dim v_L_F As String
+        Dim zipName
+        Dim fromVersion As String
+        Dim toVersion As String
 
         If ComboBox1.Text = "Файл" Then
             OpenFileDialog1.Filter = "Обновления RiskLab|*.rlu"
@@ -34,19 +34,19 @@ Public Class upd
                 Next
                 ListBox1.Items.Add("Проверка файла обновления....")
                 My.Computer.FileSystem.CopyFile(OpenFileDialog1.FileName, CurDir() + "\upd\" + OpenFileDialog1.SafeFileName, True)
-                v_l = Mid(OpenFileDialog1.SafeFileName, 1, OpenFileDialog1.SafeFileName.Length - 4) + ".zip"
-                My.Computer.FileSystem.RenameFile(CurDir() + "\upd\" + OpenFileDialog1.SafeFileName, v_l)
-                ZipFile.ExtractToDirectory(CurDir() + "\upd\" + v_l, CurDir() + "\upd\")
+                zipName = Mid(OpenFileDialog1.SafeFileName, 1, OpenFileDialog1.SafeFileName.Length - 4) + ".zip"
+                My.Computer.FileSystem.RenameFile(CurDir() + "\upd\" + OpenFileDialog1.SafeFileName, zipName)
+                ZipFile.ExtractToDirectory(CurDir() + "\upd\" + zipName, CurDir() + "\upd\")
                 FileOpen(1, CurDir() + "\upd\VerInfo.sys", OpenMode.Input)
-                v_V = LineInput(1)
-                v_L_F = LineInput(1)
+                fromVersion = LineInput(1)
+                toVersion = LineInput(1)
                 FileClose(1)
 
-                If MainModule.VER.ToString = v_V.ToString Then
-                    ListBox1.Items.Add("Обнаружено обновление на версию " + v_L_F.ToString + " ......")
+                If MainModule.VER.ToString = fromVersion Then
+                    ListBox1.Items.Add("Обнаружено обновление на версию " + toVersion + " ......")
                     ListBox1.Items.Add("Обновление готово к установке....")
                     Button1.Enabled = True
-                ElseIf MainModule.VER.ToString <> v_V.ToString Then
+                ElseIf MainModule.VER.ToString <> fromVersion Then
                     ListBox1.Items.Add("Файл не содержит обновлений.")
                     Button1.Enabled = False
                     Dim filetoDelete As String() = Directory.GetFiles(CurDir() + "\upd", "*.*", SearchOption.TopDirectoryOnly)
@@ -72,15 +72,15 @@ Public Class upd
                 My.Computer.FileSystem.RenameFile(CurDir() + "\upd\upd" + MainModule.VER.ToString + ".rlu", "update.zip")
                 ZipFile.ExtractToDirectory(CurDir() + "\upd\update.zip", CurDir() + "\upd\")
                 FileOpen(1, CurDir() + "\upd\VerInfo.sys", OpenMode.Input)
-                v_V = LineInput(1)
-                v_L_F = LineInput(1)
+                fromVersion = LineInput(1)
+                toVersion = LineInput(1)
                 FileClose(1)
 
-                If MainModule.VER.ToString = v_V.ToString Then
-                    ListBox1.Items.Add("Обнаружено обновление на версию " + v_L_F.ToString + " ......")
+                If MainModule.VER.ToString = fromVersion Then
+                    ListBox1.Items.Add("Обнаружено обновление на версию " + toVersion + " ......")
                     ListBox1.Items.Add("Обновление готово к установке....")
                     Button1.Enabled = True
-                ElseIf MainModule.VER.ToString <> v_V.ToString Then
+                ElseIf MainModule.VER.ToString <> fromVersion Then
                     ListBox1.Items.Add("Файл не содержит обновлений.")
                     Button1.Enabled = False
                     Dim filetoDelete As String() = Directory.GetFiles(CurDir() + "\upd", "*.*", SearchOption.TopDirectoryOnly)
